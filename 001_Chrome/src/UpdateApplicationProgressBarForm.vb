@@ -1,5 +1,6 @@
 Imports Amazon.S3
 Imports Amazon.S3.Model
+Imports IO = System.IO
 
 Public Class UpdateApplicationProgressBarForm
     Dim listObjectRequest As New ListObjectsRequest

@@ -48,9 +48,9 @@ Public Class updateNowForm
             My.Computer.FileSystem.DeleteFile(tool)
             MessageBox.Show("After Delete")
 
-            wClient.DownloadFileAsync(New Uri("https://downloads.example/Ixralia_Typing_Updates/windows10/Ixralia_Typing.exe"), directoryPath & "\" & "Ixralia_Typing.exe")
+            wClient.DownloadFileAsync(New Uri(My.Settings.updateExeUrl), directoryPath & "\" & "Ixralia_Typing.exe")
         Else
-            wClient.DownloadFileAsync(New Uri("https://downloads.example/Ixralia_Typing_Updates/windows10/Ixralia_Typing.exe"), directoryPath & "\" & "Ixralia_Typing.exe")
+            wClient.DownloadFileAsync(New Uri(My.Settings.updateExeUrl), directoryPath & "\" & "Ixralia_Typing.exe")
         End If
 
         Return True

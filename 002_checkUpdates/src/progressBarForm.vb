@@ -4,7 +4,7 @@ Public Class progressBarForm
     Dim directoryPath As String = My.Application.Info.DirectoryPath
     Dim wClient As New WebClient
     Dim tool As String = directoryPath & "\Ixralia_Typing.exe"
-    Dim url = "https://updates.typing.example/windows10/Ixralia_Typing.exe"
+    Dim url = My.Settings.updateExeUrl
 
     Private Sub progressBarForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         checkProcess()

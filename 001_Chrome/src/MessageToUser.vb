@@ -1,0 +1,3 @@
+Public Class MessageToUser
+    Property message As String = ""
+End Class

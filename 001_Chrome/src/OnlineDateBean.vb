@@ -1,0 +1,3 @@
+Public Class OnlineDateBean
+    Property datetime As String = ""
+End Class

@@ -1,0 +1,3 @@
+Public Class activationProcessAnother
+    Inherits activationForm
+End Class

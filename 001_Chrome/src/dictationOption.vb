@@ -1,0 +1,3 @@
+Public Class dictationOption
+    Inherits Form
+End Class

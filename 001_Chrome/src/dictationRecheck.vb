@@ -1,0 +1,3 @@
+Public Class dictationRecheck
+    Inherits Form
+End Class

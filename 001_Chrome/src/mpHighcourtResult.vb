@@ -1,0 +1,3 @@
+Public Class mpHighcourtResult
+    Inherits Form
+End Class

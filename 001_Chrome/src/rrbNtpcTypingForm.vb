@@ -1,0 +1,3 @@
+Public Class rrbNtpcTypingForm
+    Inherits typingForm
+End Class

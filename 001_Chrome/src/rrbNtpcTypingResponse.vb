@@ -1,0 +1,3 @@
+Public Class rrbNtpcTypingResponse
+    Inherits Form
+End Class
