@@ -42,7 +42,7 @@ Public Class progressBarForm
         Dim cryptTxt As String = ""
         Dim fileName As String = My.Settings.dictationFileName.Substring(0, My.Settings.dictationFileName.Length - 4)
 
-        If My.Computer.FileSystem.FileExists(directoryPath & "\Live_Test_Dictation\Paragraph\" & fileName & ".txt") Then
+        If My.Computer.FileSystem.FileExists(IO.Path.Combine(directoryPath, "Live_Test_Dictation", "Paragraph", fileName & ".txt")) Then
             Dim stream As New System.IO.StreamReader(directoryPath & "\Live_Test_Dictation\Paragraph\" & fileName & ".txt")
             cryptTxt = stream.ReadLine()
             stream.Close()

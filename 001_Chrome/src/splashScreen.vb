@@ -79,9 +79,9 @@ Public Class splashScreen
             paragraphLocalPath = "User Input Paragraph"
             If Not Directory.Exists(paragraphLocalPath) Then
                 Directory.CreateDirectory(paragraphLocalPath)
-                Directory.CreateDirectory(paragraphLocalPath + "\Hindi")
-                Directory.CreateDirectory(paragraphLocalPath + "\English")
-                Directory.CreateDirectory(paragraphLocalPath + "\Hindi Krutidev")
+                Directory.CreateDirectory(Path.Combine(paragraphLocalPath, "Hindi"))
+                Directory.CreateDirectory(Path.Combine(paragraphLocalPath, "English"))
+                Directory.CreateDirectory(Path.Combine(paragraphLocalPath, "Hindi Krutidev"))
             End If
             If Not Directory.Exists("Live_Test_Paragraphs") Then
                 Directory.CreateDirectory("Live_Test_Paragraphs")

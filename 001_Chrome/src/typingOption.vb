@@ -441,7 +441,7 @@ Public Class typingOption
         End If
 
         ' Example: "English" with Medium gives the relative folder "English\Medium Paragraph".
-        Me.language = Me.language & "\" & paraTypeShortMediumLong()
+        Me.language = Path.Combine(Me.language, paraTypeShortMediumLong())
 
         ' The +1 skips the backslash after the folder. For "Hindi\Medium Paragraph" (22 chars),
         ' "Hindi\Medium Paragraph\Para-01.txt" gives Substring(23, 34 - 23 - 4) = "Para-01".
@@ -489,18 +489,18 @@ Public Class typingOption
             ' Any other language, including "Hindi Remington Gail", lists the "Hindi Krutidev"
             ' user folder.
             If Me.testLanguage = "Hindi" Or Me.testLanguage = "Hindi Court Matter" Then
-                If My.Computer.FileSystem.DirectoryExists(userInputHindiFileName & "\Hindi") Then
-                    hindiFilesNames = Directory.GetFiles(userInputHindiFileName & "\Hindi")
+                If My.Computer.FileSystem.DirectoryExists(Path.Combine(userInputHindiFileName, "Hindi")) Then
+                    hindiFilesNames = Directory.GetFiles(Path.Combine(userInputHindiFileName, "Hindi"))
                 End If
 
             ElseIf Me.testLanguage = "English" Or Me.testLanguage = "English Court Matter" Then
-                If My.Computer.FileSystem.DirectoryExists(userInputHindiFileName & "\English") Then
-                    hindiFilesNames = Directory.GetFiles(userInputHindiFileName & "\English")
+                If My.Computer.FileSystem.DirectoryExists(Path.Combine(userInputHindiFileName, "English")) Then
+                    hindiFilesNames = Directory.GetFiles(Path.Combine(userInputHindiFileName, "English"))
                 End If
 
             Else
-                If My.Computer.FileSystem.DirectoryExists(userInputHindiFileName & "\Hindi Krutidev") Then
-                    hindiFilesNames = Directory.GetFiles(userInputHindiFileName & "\Hindi Krutidev")
+                If My.Computer.FileSystem.DirectoryExists(Path.Combine(userInputHindiFileName, "Hindi Krutidev")) Then
+                    hindiFilesNames = Directory.GetFiles(Path.Combine(userInputHindiFileName, "Hindi Krutidev"))
                 End If
             End If
         Catch ex As Exception

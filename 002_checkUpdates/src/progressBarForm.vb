@@ -3,7 +3,7 @@ Imports System.Net
 Public Class progressBarForm
     Dim directoryPath As String = My.Application.Info.DirectoryPath
     Dim wClient As New WebClient
-    Dim tool As String = directoryPath & "\Ixralia_Typing.exe"
+    Dim tool As String = IO.Path.Combine(directoryPath, "Ixralia_Typing.exe")
     Dim url = My.Settings.updateExeUrl
 
     Private Sub progressBarForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -47,8 +47,8 @@ Public Class progressBarForm
 
     Sub client_DownloadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
         MessageBox.Show("Application Successfully Updated.")
-        My.Computer.FileSystem.DeleteFile(directoryPath & "\Ixralia_Typing.exe")
-        My.Computer.FileSystem.RenameFile(directoryPath & "\Ixralia_Typing1.exe", "Ixralia_Typing.exe")
+        My.Computer.FileSystem.DeleteFile(tool)
+        My.Computer.FileSystem.RenameFile(IO.Path.Combine(directoryPath, "Ixralia_Typing1.exe"), "Ixralia_Typing.exe")
         Me.Close()
         Process.Start(tool)
 
