@@ -1,5 +1,6 @@
 Imports System.Configuration
 Imports System.IO
+Imports System.Reflection
 
 Namespace My
     Partial Friend Class MyApplication
@@ -7,8 +8,14 @@ Namespace My
         ' same file and into the "backup" folder that splashScreen recovers from.
         Protected Overrides Sub OnShutdown()
             MyBase.OnShutdown()
-            Dim settingsFile As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
-            Dim settingsBackup As New BackupManager(settingsFile, Path.Combine(Path.GetDirectoryName(settingsFile), "backup"))
+            Dim configFile As String = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+            Dim settingsFile As String = configFile
+            ' Mono's settings provider keeps user.config elsewhere than the path the configuration names.
+            Dim monoProvider As Type = GetType(Uri).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
+            If Not File.Exists(settingsFile) AndAlso monoProvider IsNot Nothing Then
+                settingsFile = monoProvider.GetProperty("UserLocalFullPath", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+            End If
+            Dim settingsBackup As New BackupManager(settingsFile, Path.Combine(Path.GetDirectoryName(configFile), "backup"))
             settingsBackup.BackupSettings()
         End Sub
     End Class
