@@ -738,12 +738,12 @@ Public Class RemingtonKeyboard
     End Function
 
     ''' <summary>
-    ''' Swaps each single-character resource for its ...EkWordMe string form. The For upper bound is
-    ''' evaluated once, from the starting length.
+    ''' Swaps each single-character resource for its ...EkWordMe string form, from the end, so an
+    ''' insertion does not move what is still to be checked.
     ''' </summary>
     Public Function adjust_Da_Ke_Neeche_Ki_Bindi_Dha_Ke_Neeche_Ki_Bindi(paragraph As String) As String
         Try
-            For i As Integer = 0 To paragraph.Length - 1
+            For i As Integer = paragraph.Length - 1 To 0 Step -1
                 If paragraph(i) = My.Resources.daKeNeecheBindi Then
                     paragraph = paragraph.Substring(0, i) & My.Resources.daKeNeecheBindiEkWordMe & paragraph.Substring(i + 1, paragraph.Length - i - 1)
                 End If
@@ -780,7 +780,7 @@ Public Class RemingtonKeyboard
         Dim mistakeLevel As Integer = 1
 
         If given.Length > typed.Length Then
-            For i As Integer = 0 To given.Length - 1
+            For i As Integer = 0 To typed.Length - 1
                 If given(i) <> typed(i) Then
                     If given(i + 1) = typed(i) Then
                         i += 1
@@ -790,7 +790,7 @@ Public Class RemingtonKeyboard
                 End If
             Next
         Else
-            For i As Integer = 0 To typed.Length - 1
+            For i As Integer = 0 To given.Length - 1
                 If given(i) <> typed(i) Then
                     If typed(i + 1) = given(i) Then
                         i += 1

@@ -1225,7 +1225,7 @@ Public Class RemingtonKeyboardWindows10
     Function adjust_Da_Ke_Neeche_Ki_Bindi_Dha_Ke_Neeche_Ki_Bindi(paragraph As String) As String
         Try
 
-            For i = 0 To paragraph.Length - 1
+            For i = paragraph.Length - 1 To 0 Step -1
                 If paragraph(i) = My.Resources.Resources.daKeNeecheBindi Then
                     paragraph = paragraph.Substring(0, i) & My.Resources.Resources.daKeNeecheBindiEkWordMe & (paragraph.Substring(i + 1, paragraph.Length - i - 1)) '18th code
                 End If
@@ -1262,7 +1262,7 @@ Public Class RemingtonKeyboardWindows10
         ' adds one.
         Dim spellingErrorUnequallength As Integer = 1
         If given.Length > typed.Length Then
-            For i = 0 To given.Length - 1
+            For i = 0 To typed.Length - 1
 
                 If Not given(i) = typed(i) Then
                     If given(i + 1) = typed(i) Then
@@ -1275,7 +1275,7 @@ Public Class RemingtonKeyboardWindows10
                 End If
             Next
         Else
-            For i = 0 To typed.Length - 1
+            For i = 0 To given.Length - 1
 
                 If Not given(i) = typed(i) Then
                     If typed(i + 1) = given(i) Then

@@ -432,7 +432,7 @@ Public Class ParagraphFormatting
     Public Function removeSpecialCharacters(ByVal paragraph As String) As String
         Dim endIndex = paragraph.Length - 1
 
-        For i As Integer = 0 To endIndex
+        For i As Integer = endIndex To 0 Step -1
             Try
 
                 If i <= paragraph.Length - 1 Then
