@@ -14,7 +14,7 @@ Public Class UpdaterTests
         File.Copy(GetType(WMPLib.WindowsMediaPlayer).Assembly.Location, update)
         If existed Then File.Move(tutor, tutor & ".kept")
         File.WriteAllText(tutor, "old")
-        Settings.Default.updateExeUrl = "http://downloads.example/Ixralia_Typing.exe"
+        Settings.Default("updateExeUrl") = "http://downloads.example/Ixralia_Typing.exe"
         Try
             Dialogs.Watch()
             Using New WebStandIn(served)

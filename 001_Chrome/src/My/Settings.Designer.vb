@@ -704,15 +704,12 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://downloads.example/Ixralia_Typing_Updates/windows10/Ixralia_Typing.exe")>  _
-        Public Property updateExeUrl() As Global.System.String
+        Public ReadOnly Property updateExeUrl() As Global.System.String
             Get
                 Return CType(Me("updateExeUrl"),Global.System.String)
             End Get
-            Set
-                Me("updateExeUrl") = value
-            End Set
         End Property
         
     End Class

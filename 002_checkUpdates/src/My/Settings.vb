@@ -2,15 +2,12 @@ Namespace My
     
     Partial Friend NotInheritable Class MySettings
         
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("https://updates.typing.example/windows10/Ixralia_Typing.exe")>  _
-        Public Property updateExeUrl() As Global.System.String
+        Public ReadOnly Property updateExeUrl() As Global.System.String
             Get
                 Return CType(Me("updateExeUrl"),Global.System.String)
             End Get
-            Set
-                Me("updateExeUrl") = value
-            End Set
         End Property
         
     End Class
