@@ -43,18 +43,14 @@ Public Class userDetailsForm
             .userSystemId = My.Settings.systemId
         }
         File.WriteAllText("userdetails.txt", EncryptionDecrytion.passwordEncrypt("", JsonConvert.SerializeObject(bean, Formatting.Indented), "key"))
-        ' A failed upload leaves detailsSavedToUs False, so splashScreen uploads userdetails.txt later.
-        Try
-            If dateUtil.haveInternetConnection() Then
-                Dim client As New FireSharp.FirebaseClient(New FireSharp.Config.FirebaseConfig With {
-                    .AuthSecret = My.Resources.firebaseAuthSecret,
-                    .BasePath = My.Resources.firebaseBasePath
-                })
-                client.Set(Of UserDetailsBean)("Users/" & My.Settings.userIdFromDateTime, bean)
-                My.Settings.detailsSavedToUs = True
-            End If
-        Catch
-        End Try
+        If dateUtil.haveInternetConnection() Then
+            Dim client As New FireSharp.FirebaseClient(New FireSharp.Config.FirebaseConfig With {
+                .AuthSecret = My.Resources.firebaseAuthSecret,
+                .BasePath = My.Resources.firebaseBasePath
+            })
+            client.Set(Of UserDetailsBean)("Users/" & My.Settings.userIdFromDateTime, bean)
+            My.Settings.detailsSavedToUs = True
+        End If
         Cursor.Current = Cursors.Default
         UtilityMethods.openForm(examSelection)
         Me.Close()
