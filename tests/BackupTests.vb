@@ -1,29 +1,35 @@
 Imports System.Configuration
+Imports System.Reflection
+Imports Chrome
+Imports Settings = Chrome.My.MySettings
 
 Public Class BackupTests
+    Inherits FlowTest
+
     <Fact>
-    Public Sub TheBackupRestoresACorruptedSettingsFile()
-        Dim settingsFile = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+    Public Sub SplashScreenRestoresTheSettingsBackedUpAtExit()
+        Dialogs.Watch()
+        Settings.Default.defaultUserName = "Ravi"
+        ' The exit: the settings are saved, then backed up.
+        GetType(Chrome.My.MyApplication).GetMethod("OnShutdown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Chrome.My.MyProject.Application, Nothing)
+        Dim settingsFile = Chrome.My.MyApplication.UserSettingsFile()
         Dim backupFolder = Path.Combine(Path.GetDirectoryName(settingsFile), "backup")
-        Dim backupFile = Path.Combine(backupFolder, Path.GetFileName(settingsFile))
-        Dim saved = File.Exists(settingsFile)
-        Dim original = If(saved, File.ReadAllBytes(settingsFile), Text.Encoding.UTF8.GetBytes("<configuration><userSettings>ऑन</userSettings></configuration>"))
+        Dim saved = File.ReadAllBytes(settingsFile)
         Try
-            Directory.CreateDirectory(Path.GetDirectoryName(settingsFile))
-            File.WriteAllBytes(settingsFile, original)
-            Call New Chrome.My.BackupManager(settingsFile, backupFolder).BackupSettings()
-            Assert.Equal(original, File.ReadAllBytes(backupFile))
-
-            File.WriteAllText(settingsFile, "<configuration><userSett")
-            Call New Chrome.My.RecoveryManager(settingsFile, backupFolder).RecoverSettingsFile()
-            Assert.Equal(original, File.ReadAllBytes(settingsFile))
-
-            File.Delete(settingsFile)
-            Call New Chrome.My.BackupManager(settingsFile, backupFolder).BackupSettings()
-            Assert.Equal(original, File.ReadAllBytes(backupFile))
+            File.WriteAllText(settingsFile, "<configuration><broken")
+            Settings.Default.Reload()
+            Assert.ThrowsAny(Of ConfigurationErrorsException)(Function() Settings.Default.defaultUserName)
+            Dim splash As New splashScreen
+            splash.Show()
+            Assert.Equal(saved, File.ReadAllBytes(settingsFile))
+            Settings.Default.Reload()
+            Assert.Equal("Ravi", Settings.Default.defaultUserName)
+            Assert.Empty(Dialogs.Messages)
         Finally
-            If Directory.Exists(backupFolder) Then Directory.Delete(backupFolder, True)
-            If saved Then File.WriteAllBytes(settingsFile, original) Else File.Delete(settingsFile)
+            Directory.Delete(backupFolder, True)
+            File.WriteAllBytes(settingsFile, saved)
+            Settings.Default.Reload()
+            Settings.Default.defaultUserName = ""
         End Try
     End Sub
 End Class

@@ -99,7 +99,7 @@ Public Class splashScreen
         Catch ex As Exception
             Try
                 Dim appConfig As System.Configuration.Configuration = System.Configuration.ConfigurationManager.OpenExeConfiguration(System.Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal)
-                Dim applicationInfoPath As String = appConfig.FilePath
+                Dim applicationInfoPath As String = My.MyApplication.UserSettingsFile()
                 Dim backupDirectory As String = Path.Combine(Path.GetDirectoryName(applicationInfoPath), "backup")
                 Dim settingsRecovery As My.RecoveryManager = New My.RecoveryManager(applicationInfoPath, backupDirectory)
                 settingsRecovery.RecoverSettingsFile()
