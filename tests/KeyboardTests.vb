@@ -21,8 +21,8 @@ Public Class KeyboardTests
     <InlineData(False)>
     <InlineData(True)>
     Public Sub KeysBecomeRemingtonHindi(windows10 As Boolean)
-        Dim words = {"gS", "fd;k", "dk;Z", "ljdkj", "esa", "dks", "vkSj", "D;k", "fgUnh"}
-        Assert.Equal({"है", "किया", "कार्य", "सरकार", "में", "को", "और", "क्" & Zwj & "या", "हिन्" & Zwj & "दी"}, words.Select(Function(w) Typed(windows10, w)))
+        Dim words = {"gS", "fd;k", "dk;Z", "ljdkj", "esa", "dks", "vkSj", "D;k", "fgUnh", "vDrZ"}
+        Assert.Equal({"है", "किया", "कार्य", "सरकार", "में", "को", "और", "क्" & Zwj & "या", "हिन्" & Zwj & "दी", "अर्क्" & Zwj & "त"}, words.Select(Function(w) Typed(windows10, w)))
     End Sub
 
     <Fact>
@@ -58,6 +58,7 @@ Public Class KeyboardTests
         Assert.Equal(2, k.halfMistakeSpellingErrorUnequalCharacter("cat", "cxrt"))
         Assert.Equal(1, k.halfMistakeSpellingErrorUnequalCharacter("cats", "cat"))
         Assert.Equal(1, k.halfMistakeSpellingErrorUnequalCharacter("wate", "water"))
+        Assert.Equal(2, k.halfMistakeSpellingErrorUnequalCharacter("cat", "cab"))
         Assert.Equal({1, 2, 3, 0}, {"word", "wore", "wORd", "Wxyz"}.Select(Function(t) CInt(k.capitalizaionError("Word", t))))
         Assert.Equal(1, k.transpositionError("form", "from"))
         Assert.Equal(2, k.transpositionError("abcd", "bacx"))

@@ -792,7 +792,7 @@ Public Class RemingtonKeyboard
         Else
             For i As Integer = 0 To given.Length - 1
                 If given(i) <> typed(i) Then
-                    If typed(i + 1) = given(i) Then
+                    If i + 1 < typed.Length AndAlso typed(i + 1) = given(i) Then
                         i += 1
                     Else
                         mistakeLevel += 1

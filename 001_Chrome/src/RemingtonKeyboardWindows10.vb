@@ -479,7 +479,7 @@ Public Class RemingtonKeyboardWindows10
                         wrintingBox.AppendText(My.Resources.Resources.zC & conso.Substring(0, conso.Length - 1) & My.Resources.Resources.ooMatra)
 
                     ElseIf hindiAadhaWordCharacterArray.Contains(wrintingBox.Text.Substring(wrintingBox.Text.Length - 4, 3)) Then
-                        wrintingBox.Select(wrintingBox.Text.Length - 3, 3)
+                        wrintingBox.Select(wrintingBox.Text.Length - 4, 4)
                         Dim conso = wrintingBox.SelectedText
                         wrintingBox.SelectedText = String.Empty
                         wrintingBox.AppendText(My.Resources.Resources.zC & conso.Substring(0, 3) & conso.Substring(3, 1))
@@ -1278,7 +1278,7 @@ Public Class RemingtonKeyboardWindows10
             For i = 0 To given.Length - 1
 
                 If Not given(i) = typed(i) Then
-                    If typed(i + 1) = given(i) Then
+                    If i + 1 < typed.Length AndAlso typed(i + 1) = given(i) Then
                         i = i + 1
                     Else
                         spellingErrorUnequallength = spellingErrorUnequallength + 1
