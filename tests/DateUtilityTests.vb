@@ -22,6 +22,7 @@ Public Class DateUtilityTests
     <InlineData("15-12-2022", 12, "15-12-2023")>
     <InlineData("15-12-2022", 24, "15-12-2024")>
     <InlineData("15-06-2022", 24, "15-06-2024")>
+    <InlineData("15-12-2022", 36, "15-12-2025")>
     <InlineData("15/06/2022", 6, "0-0-0")>
     Public Sub AddMonthsRollsOverYears(datee As String, months As Integer, expected As String)
         Assert.Equal(expected, util.addMonthsInCurrentDate(datee, months))

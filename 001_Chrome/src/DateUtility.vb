@@ -30,6 +30,7 @@ Public Class DateUtility
                 Dim response As WebResponse = request.GetResponse()
                 Dim reader As StreamReader = New StreamReader(response.GetResponseStream())
                 Dim result As String = reader.ReadToEnd()
+                response.Close()
                 Dim obj As OnlineDateBean = JsonConvert.DeserializeObject(Of OnlineDateBean)(result)
 
                 Dim dateTime As String = obj.datetime
@@ -59,6 +60,7 @@ Public Class DateUtility
                     Dim response As WebResponse = request.GetResponse()
                     Dim reader As StreamReader = New StreamReader(response.GetResponseStream())
                     Dim result As String = reader.ReadToEnd()
+                    response.Close()
                     Dim obj As OnlineDateBean = JsonConvert.DeserializeObject(Of OnlineDateBean)(result)
 
                     Dim dateTime As String = obj.datetime
@@ -208,13 +210,13 @@ Public Class DateUtility
             Dim yearUp As Double = Int(month / 12)
             If month Mod 36 = 0 Then
                 month = 12
-                year = arrayOfDate(2) + 2
+                year = arrayOfDate(2) + yearUp - 1
             ElseIf month Mod 24 = 0 Then
                 month = 12
-                year = arrayOfDate(2) + 1
+                year = arrayOfDate(2) + yearUp - 1
             ElseIf month Mod 12 = 0 Then
                 month = 12
-                year = arrayOfDate(2)
+                year = arrayOfDate(2) + yearUp - 1
             Else
                 month = month Mod 12
                 year = arrayOfDate(2) + yearUp
