@@ -30,10 +30,10 @@ Public Class DownloadTests
             Assert.Equal(mp3.Count, New FileInfo(audio).Length)
             Assert.Equal("Duration : 00:10", dictation.durationLabel.Text)
             Assert.StartsWith("Regular practice", Settings.Default.dictationGivenContent)
-            dictation.dictationContent.Text = "Regular practice makes typing easy"
+            dictation.dictationContent.Text = "Regular practice  makes" & vbLf & "typing easy "
             dictation.submitDictation.PerformClick()
             Dim result As dictationResult = Opened(Of dictationResult)()
-            Assert.Equal("Regular practice makes typing easy|Total Word : 5", result.dictationContent.Text & "|" & result.totalWord.Text)
+            Assert.Equal("Regular practice  makes" & vbLf & "typing easy |Total Word : 5", result.dictationContent.Text & "|" & result.totalWord.Text)
             result.submitDictation.PerformClick()
             Opened(Of examSelection)()
             Assert.Empty(Dialogs.Messages)
@@ -41,6 +41,39 @@ Public Class DownloadTests
             File.Delete(audio)
             Directory.Delete(served, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AFailedDictationDownloadReturnsToExamSelection()
+        Dialogs.Watch()
+        Dim served = TempFolder()
+        Settings.Default.liveTestDictationUrl = "http://downloads.example/Live_Test_Dictation_01.mp3"
+        Settings.Default.liveTestDictationName = "Live_Test_Dictation_01"
+        Try
+            Using New WebStandIn(served)
+                Dim progress As New progressBarForm
+                RunFromWorkingDirectory(progress)
+                progress.Show()
+                Opened(Of examSelection)()
+            End Using
+            Assert.StartsWith("Some Problem Occured. Try again after sometime.", Dialogs.Messages.Single())
+            Assert.Empty(Application.OpenForms.OfType(Of dictationForm)())
+        Finally
+            File.Delete(Path.Combine("Live_Test_Dictation", "Audio", "Live_Test_Dictation_01.mp3"))
+            Directory.Delete(served, True)
+        End Try
+    End Sub
+
+    ' A server that sends no content length reports a total of -1 bytes.
+    <Fact>
+    Public Sub ProgressWithoutAContentLengthStaysAtZero()
+        Dim args As DownloadProgressChangedEventArgs = Activator.CreateInstance(GetType(DownloadProgressChangedEventArgs),
+            Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {0, Nothing, 4096L, -1L}, Nothing)
+        Dim tutor As New progressBarForm
+        tutor.client_ProgressChanged(Nothing, args)
+        Dim updater As New checkUpdates.progressBarForm
+        updater.client_ProgressChanged(Nothing, args)
+        Assert.Equal({0, 0}, {tutor.ProgressBar1.Value, updater.ProgressBar1.Value})
     End Sub
 
     <Fact>

@@ -7,9 +7,8 @@ Public Class dictationResult
         dictationContent.Text = My.Settings.userDictationContent
         userName.Text = "Name : " & My.Settings.userName
         rollNo.Text = "Roll No : " & My.Settings.rollNo
-        ' Counts pieces between single spaces, so empty text still shows 1, "a  b" shows 3, and
-        ' words separated only by line breaks count as one.
-        totalWord.Text = "Total Word : " & dictationContent.Text.Split(CChar(" ")).Length
+        ' Counts the words between spaces and line breaks; empty text shows 0.
+        totalWord.Text = "Total Word : " & dictationContent.Text.Split(New Char() {" "c, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries).Length
 
         Me.BackColor = If(My.Settings.nightMode, Color.Black, Color.WhiteSmoke)
         Me.ForeColor = If(My.Settings.nightMode, Color.WhiteSmoke, Color.Black)

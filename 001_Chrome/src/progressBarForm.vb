@@ -21,12 +21,19 @@ Public Class progressBarForm
     Public Sub client_ProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs)
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
-        Dim percentage As Double = bytesIn / totalBytes * 100
+        ' Without a content length the total is -1, and the bar stays at 0.
+        Dim percentage As Double = If(totalBytes > 0, bytesIn / totalBytes * 100, 0)
         customLabel.Text = "Please wait while we setting up the environment..  " + CStr(Math.Round(percentage, 2)) + " %"
         ProgressBar1.Value = Int32.Parse(Math.Truncate(percentage).ToString())
     End Sub
 
     Public Sub client_DownloadCompleted(sender As Object, e As AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Some Problem Occured. Try again after sometime. " + e.Error.Message)
+            UtilityMethods.openForm(examSelection)
+            Me.Close()
+            Return
+        End If
 
         Dim dictationPath As String = directoryPath + "\Live_Test_Dictation\Audio\"
         Dim dictationFileName As String = My.Settings.liveTestDictationName + ".mp3"
