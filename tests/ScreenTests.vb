@@ -30,6 +30,10 @@ Public Class ScreenTests
             Assert.Equal({"Settings saved successfully."}, Dialogs.Messages)
             Assert.Equal("False|False|True|False|True|Meena|250|Windows 7", String.Join("|", Settings.Default.highlighter, Settings.Default.backspace, Settings.Default.backspaceTypeSpecial,
                 Settings.Default.autoScroll, Settings.Default.nightMode, Settings.Default.defaultUserName, Settings.Default.wordLimit, Settings.Default.osName))
+            ' Pasted text passes the key filter; what is not a whole number means no limit.
+            form.setWordLimit.Text = "ten"
+            form.saveSettings.PerformClick()
+            Assert.Equal(0, Settings.Default.wordLimit)
         Finally
             Settings.Default.nightMode = False
             Settings.Default.osName = "Windows 7+"

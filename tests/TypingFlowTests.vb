@@ -68,6 +68,25 @@ Public Class TypingFlowTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AFolderWithoutParagraphFilesListsNothing()
+        Dim installed = Directory.GetCurrentDirectory()
+        Dim folder = TempFolder()
+        Directory.CreateDirectory(Path.Combine(folder, "English", "Medium Paragraph"))
+        File.WriteAllText(Path.Combine(folder, "English", "Medium Paragraph", "notes.doc"), "")
+        Settings.Default.chooseYourExam = "Other Exams"
+        Directory.SetCurrentDirectory(folder)
+        Try
+            Dim options As New typingOption
+            options.Show()
+            options.testLanguageCB.SelectedItem = "English"
+            Assert.Empty(options.selectParagraphCB.Items)
+        Finally
+            Directory.SetCurrentDirectory(installed)
+            Directory.Delete(folder, True)
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("Other Exams", GetType(typingForm))>
     <InlineData("SSC", GetType(rrbNtpcTypingForm))>

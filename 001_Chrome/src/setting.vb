@@ -45,9 +45,10 @@ Public Class setting
         My.Settings.autoScroll = autoScroll.Checked
         My.Settings.defaultUserName = defaultUserName.Text
         My.Settings.nightMode = nightMode.Checked
-        ' A blank or whitespace-only box is stored as 0, meaning no limit.
+        ' A blank or whitespace-only box, or one that holds no whole number, is stored as 0,
+        ' meaning no limit.
         If Not (setWordLimit.Text.Trim = "") Then
-            My.Settings.wordLimit = CInt(setWordLimit.Text)
+            Integer.TryParse(setWordLimit.Text, My.Settings.wordLimit)
         Else
             My.Settings.wordLimit = 0
         End If

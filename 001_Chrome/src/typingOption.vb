@@ -523,7 +523,7 @@ Public Class typingOption
 
         ' Selecting the first entry raises SelectedIndexChanged, which loads that paragraph. With
         ' no entries, nothing is selected.
-        If index > 0 Or indexHindiUserParagraph > 0 Then
+        If selectParagraphCB.Items.Count > 0 Then
             selectParagraphCB.SelectedIndex = 0
         End If
 
