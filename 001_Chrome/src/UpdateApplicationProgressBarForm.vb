@@ -39,7 +39,11 @@ Public Class UpdateApplicationProgressBarForm
                 End If
                 If filePath IsNot Nothing AndAlso filePath.StartsWith(baseDirectory, StringComparison.OrdinalIgnoreCase) Then
                     myreq.Key = s3_Object.Key
-                    s3Client.GetObject(myreq).WriteResponseStreamToFile(filePath)
+                    ' A file hidden by an earlier update can't be overwritten until it is made normal.
+                    If IO.File.Exists(filePath) Then IO.File.SetAttributes(filePath, IO.FileAttributes.Normal)
+                    Using response As GetObjectResponse = s3Client.GetObject(myreq)
+                        response.WriteResponseStreamToFile(filePath)
+                    End Using
 
                     'Make the file hidden
                     Dim file As New IO.FileInfo(filePath)

@@ -42,10 +42,10 @@ Public Class updateNowForm
 
 
     Public Function getUpdate() As Boolean
-        If System.IO.File.Exists(tool) = True Then
+        If System.IO.File.Exists(IO.Path.Combine(directoryPath, tool)) = True Then
             MessageBox.Show("Before Delete")
 
-            My.Computer.FileSystem.DeleteFile(tool)
+            My.Computer.FileSystem.DeleteFile(IO.Path.Combine(directoryPath, tool))
             MessageBox.Show("After Delete")
 
             wClient.DownloadFileAsync(New Uri(My.Settings.updateExeUrl), directoryPath & "\" & "Ixralia_Typing.exe")
