@@ -4,14 +4,17 @@ Public Class UpdaterTests
     ' The updater replaces and restarts Ixralia_Typing.exe next to checkUpdates.exe: a shadow-copy folder
     ' here, or tests/bin without shadow copying. The served update is a copy of a library without an entry
     ' point, so the restart ends at once; what was there before is put back only after it has gone.
-    <Fact>
-    Public Sub TheUpdaterReplacesTheTutorWithTheDownload()
+    ' A failed download leaves the tutor as it was.
+    <Theory>
+    <InlineData(True, "Application Successfully Updated.")>
+    <InlineData(False, "Some Problem Occured. Try again after sometime. ")>
+    Public Sub TheUpdaterReplacesTheTutorWithTheDownload(updateServed As Boolean, message As String)
         Dim folder = Path.GetDirectoryName(GetType(checkUpdates.progressBarForm).Assembly.Location)
         Dim tutor = Path.Combine(folder, "Ixralia_Typing.exe")
         Dim existed = File.Exists(tutor)
         Dim served = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         Dim update = Path.Combine(served, "Ixralia_Typing.exe")
-        File.Copy(GetType(WMPLib.WindowsMediaPlayer).Assembly.Location, update)
+        If updateServed Then File.Copy(GetType(WMPLib.WindowsMediaPlayer).Assembly.Location, update)
         If existed Then File.Move(tutor, tutor & ".kept")
         File.WriteAllText(tutor, "old")
         Settings.Default("updateExeUrl") = "http://downloads.example/Ixralia_Typing.exe"
@@ -20,10 +23,10 @@ Public Class UpdaterTests
             Using New WebStandIn(served)
                 Dim form As New checkUpdates.progressBarForm
                 form.getUpdate()
-                Assert.True(Dialogs.PumpUntil(Function() Dialogs.Messages.Count > 0 AndAlso Not File.Exists(Path.Combine(folder, "Ixralia_Typing1.exe")), 20))
+                Assert.True(Dialogs.PumpUntil(Function() Dialogs.Messages.Count > 0 AndAlso (Not updateServed Or Not File.Exists(Path.Combine(folder, "Ixralia_Typing1.exe"))), 20))
             End Using
-            Assert.Equal({"Application Successfully Updated."}, Dialogs.Messages)
-            Assert.Equal(File.ReadAllBytes(update), File.ReadAllBytes(tutor))
+            Assert.StartsWith(message, Dialogs.Messages.Single())
+            Assert.Equal(If(updateServed, File.ReadAllBytes(update), Text.Encoding.ASCII.GetBytes("old")), File.ReadAllBytes(tutor))
         Finally
             Assert.True(Dialogs.PumpUntil(Function() Not ChildRunning(), 20))
             File.Delete(Path.Combine(folder, "Ixralia_Typing1.exe"))

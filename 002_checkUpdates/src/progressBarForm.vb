@@ -17,7 +17,7 @@ Public Class progressBarForm
             If proc.ProcessName = "Ixralia_Typing" Then
 
                 proc.Kill()
-                getUpdate()
+                If Not wClient.IsBusy Then getUpdate()
             End If
         Next
 
@@ -36,7 +36,8 @@ Public Class progressBarForm
     Sub client_ProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs)
         Dim byteIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
-        Dim percentage As Double = byteIn / totalBytes * 100
+        ' Without a content length the total is -1, and the bar stays at 0.
+        Dim percentage As Double = If(totalBytes > 0, byteIn / totalBytes * 100, 0)
 
         progressCompletion.Text = Math.Round(percentage, 2) & " % Completing...."
 
@@ -46,6 +47,11 @@ Public Class progressBarForm
     End Sub
 
     Sub client_DownloadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then
+            MessageBox.Show("Some Problem Occured. Try again after sometime. " + e.Error.Message)
+            Me.Close()
+            Return
+        End If
         MessageBox.Show("Application Successfully Updated.")
         My.Computer.FileSystem.DeleteFile(tool)
         My.Computer.FileSystem.RenameFile(IO.Path.Combine(directoryPath, "Ixralia_Typing1.exe"), "Ixralia_Typing.exe")
