@@ -24,6 +24,7 @@ Public Class BackupTests
             Assert.Equal(saved, File.ReadAllBytes(settingsFile))
             Settings.Default.Reload()
             Assert.Equal("Ravi", Settings.Default.defaultUserName)
+            Assert.Equal("Mangal", Settings.Default.fontName)
             Assert.Empty(Dialogs.Messages)
         Finally
             Directory.Delete(backupFolder, True)
