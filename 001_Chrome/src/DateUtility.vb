@@ -208,13 +208,7 @@ Public Class DateUtility
             day = arrayOfDate(0)
             month = arrayOfDate(1) + addMonth
             Dim yearUp As Double = Int(month / 12)
-            If month Mod 36 = 0 Then
-                month = 12
-                year = arrayOfDate(2) + yearUp - 1
-            ElseIf month Mod 24 = 0 Then
-                month = 12
-                year = arrayOfDate(2) + yearUp - 1
-            ElseIf month Mod 12 = 0 Then
+            If month Mod 12 = 0 Then
                 month = 12
                 year = arrayOfDate(2) + yearUp - 1
             Else
