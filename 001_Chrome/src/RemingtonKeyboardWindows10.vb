@@ -407,10 +407,10 @@ Public Class RemingtonKeyboardWindows10
                         If Not wrintingBox.Text.Length < 5 Then
                             If hindiAadhaWordCharacterArray.Contains(wrintingBox.Text.Substring(wrintingBox.Text.Length - 5, 3)) Then
                                 'जैसे क्त्रि में अगर कोई और रामं जुड़ता है तो क्त् होना तय है
-                                Dim softNumberWillInakb = wrintingBox.Text.Substring(wrintingBox.Text.Length - 5, 4)
+                                Dim halfLetterAndConsonant = wrintingBox.Text.Substring(wrintingBox.Text.Length - 5, 4)
                                 ' Appending f and then cutting one character means only f without
                                 ' its final character follows z.
-                                Dim removezphikar As String = softNumberWillInakb & My.Resources.Resources.z & My.Resources.Resources.f
+                                Dim removezphikar As String = halfLetterAndConsonant & My.Resources.Resources.z & My.Resources.Resources.f
                                 Dim converdVversion = removezphikar.Substring(0, removezphikar.Length - 1)
                                 wrintingBox.Select(wrintingBox.Text.Length - 1, 1)
                                 wrintingBox.SelectedText = String.Empty
@@ -1082,9 +1082,8 @@ Public Class RemingtonKeyboardWindows10
             wrintingBox.Select(wrintingBox.Text.Length - 1, 1)
             Dim wordOnwhichmatraHasToBeApplied = wrintingBox.SelectedText
             wrintingBox.SelectedText = String.Empty
-            Dim hhh = (My.Resources.Resources.zC & wordOnwhichmatraHasToBeApplied.Substring(0, wordOnwhichmatraHasToBeApplied.Length - 1) & My.Resources.Resources.f)
-            Dim qq = hhh.Substring(0, hhh.Length - 1)
-            wrintingBox.AppendText(qq)
+            Dim withRaAndMatra = (My.Resources.Resources.zC & wordOnwhichmatraHasToBeApplied.Substring(0, wordOnwhichmatraHasToBeApplied.Length - 1) & My.Resources.Resources.f)
+            wrintingBox.AppendText(withRaAndMatra.Substring(0, withRaAndMatra.Length - 1))
             Return ""
         Catch
             Return ""
@@ -1340,10 +1339,10 @@ Public Class RemingtonKeyboardWindows10
             End If
         Next
         ' Lower-casing keeps case errors out of the difference count.
-        Dim alardiff = checkAllCharacter(given.ToLower, typed.ToLower)
-        If soundtransPositionError = 1 And alardiff = 2 Then
+        Dim generalMistakeLevel = checkAllCharacter(given.ToLower, typed.ToLower)
+        If soundtransPositionError = 1 And generalMistakeLevel = 2 Then
             Return 1
-        ElseIf soundtransPositionError = 1 And alardiff > 2 Then
+        ElseIf soundtransPositionError = 1 And generalMistakeLevel > 2 Then
             Return 2
         End If
         Return soundtransPositionError
