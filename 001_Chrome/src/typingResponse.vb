@@ -95,8 +95,8 @@ Public Class typingResponse
             ' Words with these characters are first adjusted by the keyboard layout, then
             ' compared.
             If paraContentArray(wordNumber).Contains(My.Resources.daKeNeecheBindi) Or paraContentArray(wordNumber).Contains(My.Resources.dhaKeNeecheBindi) Then
-                Dim temp = keyboardLayout.adjust_Da_Ke_Neeche_Ki_Bindi_Dha_Ke_Neeche_Ki_Bindi(paraContentArray(wordNumber))
-                If (temp = userContentArray(wordNumber)) Then
+                Dim adjustedWord = keyboardLayout.adjust_Da_Ke_Neeche_Ki_Bindi_Dha_Ke_Neeche_Ki_Bindi(paraContentArray(wordNumber))
+                If (adjustedWord = userContentArray(wordNumber)) Then
                     givenContent.SelectionColor = If(Not My.Settings.highlighter, Color.DarkGray, Color.Green)
                     crtWord += 1
                 Else
