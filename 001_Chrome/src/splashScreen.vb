@@ -152,7 +152,6 @@ Public Class splashScreen
 
     Private Sub backgroundWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles backgroundWorker.DoWork
 
-        Dim bw As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
         fetchUserData()
     End Sub
 
