@@ -82,4 +82,35 @@ Public Class StartTests
             Settings.Default.userIdFromDateTime = ""
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ALaterOnlineStartOfASavedUserTakesTheNewMessage()
+        Dialogs.Watch()
+        Dim folders = {"User Input Paragraph", "Live_Test_Paragraphs", "Live_Test_Result", "Live_Test_Attempt"}.Where(Function(d) Not Directory.Exists(d)).ToList()
+        Settings.Default.userIdFromDateTime = ""
+        Settings.Default.detailsSavedToUs = False
+        Settings.Default.messageToUser = ""
+        Dim form As New userDetailsForm
+        form.Show()
+        form.fullName.Text = "Asha Verma"
+        Dim splash As New splashScreen
+        Try
+            Using New WebStandIn(Path.GetTempPath())
+                form.saveButton.PerformClick()
+                Dim database = JObject.Parse(File.ReadAllText("firebase-standin.json"))
+                database("messageToAllUsers") = New JObject(New JProperty("message", "New paragraphs added."))
+                File.WriteAllText("firebase-standin.json", database.ToString())
+                splash.Show()
+                Assert.True(Dialogs.PumpUntil(Function() splash.IsDisposed, 30))
+            End Using
+            Assert.Equal("New paragraphs added.", Settings.Default.messageToUser)
+        Finally
+            splash.Dispose()
+            File.Delete("userdetails.txt")
+            File.Delete("firebase-standin.json")
+            Settings.Default.userIdFromDateTime = ""
+            Settings.Default.activated = "0"
+            folders.ForEach(Sub(d) Directory.Delete(d, True))
+        End Try
+    End Sub
 End Class

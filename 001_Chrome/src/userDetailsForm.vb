@@ -40,7 +40,8 @@ Public Class userDetailsForm
             .howDidYouKnow = My.Settings.howYouKnowAboutUs,
             .examsYouArePreparing = My.Settings.examYouArePreparing,
             .dateWhenUserInstalled = My.Settings.dateWhenUserIntsalled,
-            .userSystemId = My.Settings.systemId
+            .userSystemId = My.Settings.systemId,
+            .activated = 0
         }
         File.WriteAllText("userdetails.txt", EncryptionDecrytion.passwordEncrypt("", JsonConvert.SerializeObject(bean, Formatting.Indented), "key"))
         If dateUtil.haveInternetConnection() Then
