@@ -109,7 +109,6 @@ Public Class StartTests
             File.Delete("userdetails.txt")
             File.Delete("firebase-standin.json")
             Settings.Default.userIdFromDateTime = ""
-            Settings.Default.activated = "0"
             folders.ForEach(Sub(d) Directory.Delete(d, True))
         End Try
     End Sub
