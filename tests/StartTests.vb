@@ -109,6 +109,7 @@ Public Class StartTests
             File.Delete("userdetails.txt")
             File.Delete("firebase-standin.json")
             Settings.Default.userIdFromDateTime = ""
+            Settings.Default.showUserMessageDialog = False
             folders.ForEach(Sub(d) Directory.Delete(d, True))
         End Try
     End Sub
